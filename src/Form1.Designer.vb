@@ -41,7 +41,7 @@ Partial Class Form1
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Text1 = New System.Windows.Forms.TextBox()
         Me.Text2 = New System.Windows.Forms.TextBox()
-        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort1 = New PolledSerialPort(Me.components)
         Me.DURUM = New System.Windows.Forms.TextBox()
         Me.sendbuton = New System.Windows.Forms.Button()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
