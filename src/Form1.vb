@@ -151,7 +151,6 @@ Eric:
             SerialPort1.Write("LCDWR 1,1-A  HEX " + Hex(65) + " DEC " + LTrim(Str(65)))
 
         ElseIf say = 2 Then
-            cont = 0
             SerialPort1.Write("")
 
         ElseIf say = 3 Then
@@ -363,7 +362,6 @@ Eric:
             SerialPort1.Write("LCDWR 2,1-                ")
 
         ElseIf say = 48 Then
-            cont = 0
 
             SerialPort1.Write("")
 

@@ -76,4 +76,35 @@ Public Class SerialTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AnimationRunsItsWholeSequence()
+        Open(form)
+        form.ListBox1.SelectedIndex = 0
+        form.aniButton.PerformClick()
+        Assert.True(WaitFor(Function() Not form.Timer1.Enabled, 120))
+        Assert.Equal(Color.Red, form.aniButton.BackColor)
+        Dim sent = LastCommands(58)
+        Assert.Equal("LCDDD", sent(0))
+        Assert.Equal("LCDER", sent(57))
+        Dim codes = form.ListBox1.Items(0).ToString().Substring(2).Split(","c)
+        Assert.Equal("LCDNC 3-" & String.Concat(codes.Select(Function(c) "<" & c & ">")), sent(6))
+    End Sub
+
+    <Fact>
+    Public Sub AnimationOnAClosedPortReportsTheError()
+        Dim boxes As New List(Of String)
+        Using closer As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot form).ToArray()
+                                            boxes.Add(box.Text)
+                                            box.Close()
+                                        Next
+                                    End Sub
+            form.aniButton.PerformClick()
+        End Using
+        Assert.Single(boxes)
+        Assert.StartsWith("  port açık değil   hata no: 5 ", form.DURUM.Text)
+        Assert.Equal(Color.Red, form.DURUM.BackColor)
+    End Sub
+
 End Class
