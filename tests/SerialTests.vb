@@ -12,16 +12,16 @@ Public Class SerialTests
         form.Dispose()
     End Sub
 
-    Friend Shared Function LastCommands(count As Integer) As String()
+    Private Shared Function LastCommands(count As Integer) As String()
         Return IO.File.ReadAllLines(Environment.GetEnvironmentVariable("EASYLCD_LOG")).Reverse().Take(count).Reverse().ToArray()
     End Function
 
-    Friend Shared Sub Open(f As Form1)
-        f.portisim.Text = Port
-        f.openport.PerformClick()
+    Private Sub Open()
+        form.portisim.Text = Port
+        form.openport.PerformClick()
     End Sub
 
-    Friend Shared Function WaitFor(done As Func(Of Boolean), seconds As Integer) As Boolean
+    Private Shared Function WaitFor(done As Func(Of Boolean), seconds As Integer) As Boolean
         Dim deadline = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > deadline
             Application.DoEvents()
@@ -40,7 +40,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub OpenPortOpensAndClosePortClosesTheBoardsPort()
-        Open(form)
+        Open()
         Assert.True(form.SerialPort1.IsOpen)
         Assert.Equal(" PORT AÇILDI", form.DURUM.Text)
         Assert.Equal(Color.GreenYellow, form.DURUM.BackColor)
@@ -58,7 +58,7 @@ Public Class SerialTests
         Assert.Contains("Yanlış COM PORT    hata no: 57", form.DURUM.Text)
         Assert.Equal(Color.Red, form.DURUM.BackColor)
 
-        Open(form)
+        Open()
         form.openport.PerformClick()
         Assert.Contains("PORT HALA AÇIK    hata no: 5 ", form.DURUM.Text)
         Assert.Equal(Color.Red, form.DURUM.BackColor)
@@ -67,7 +67,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub SendDeliversTheTextAndShowsTheAnswer()
-        Open(form)
+        Open()
         For Each sent In {"LCDWR 1,1-MERHABA", "LCDCB"}
             form.Text2.Text = sent
             form.sendbuton.PerformClick()
@@ -78,7 +78,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub AnimationRunsItsWholeSequence()
-        Open(form)
+        Open()
         form.ListBox1.SelectedIndex = 0
         form.aniButton.PerformClick()
         Assert.True(WaitFor(Function() Not form.Timer1.Enabled, 120))
@@ -86,8 +86,7 @@ Public Class SerialTests
         Dim sent = LastCommands(58)
         Assert.Equal("LCDDD", sent(0))
         Assert.Equal("LCDER", sent(57))
-        Dim codes = form.ListBox1.Items(0).ToString().Substring(2).Split(","c)
-        Assert.Equal("LCDNC 3-" & String.Concat(codes.Select(Function(c) "<" & c & ">")), sent(6))
+        Assert.Equal("LCDNC 3-" & String.Concat(FormTests.CodesOf(form.ListBox1.Items(0)).Select(Function(c) "<" & c & ">")), sent(6))
     End Sub
 
     <Fact>
