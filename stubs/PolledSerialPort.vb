@@ -7,6 +7,9 @@ Imports System.Reflection
 Public Class PolledSerialPort
     Inherits SerialPort
 
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly Raise As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", Hidden, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
+    Private Shared ReadOnly CharsArrived As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Hidden, Nothing, {SerialData.Chars}, Nothing)
     Private WithEvents Poll As Windows.Forms.Timer
 
     Public Sub New(container As ComponentModel.IContainer)
@@ -18,8 +21,7 @@ Public Class PolledSerialPort
 
     Private Sub Poll_Tick(sender As Object, e As EventArgs) Handles Poll.Tick
         If IsOpen AndAlso BytesToRead > 0 Then
-            Dim args = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {SerialData.Chars}, Nothing)
-            GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing).Invoke(Me, {args})
+            Raise.Invoke(Me, {CharsArrived})
         End If
     End Sub
 End Class
