@@ -52,6 +52,7 @@ Public Class Form1
         Thread.Sleep(500)
         DURUM.BackColor = Drawing.Color.White
 
+        portisim.Items.Clear()
         For Each portstr In My.Computer.Ports.SerialPortNames
             portisim.Items.Add(portstr)
         Next
@@ -88,12 +89,17 @@ Eric:
                "       " & ErrorToString()
             DURUM.BackColor = Drawing.Color.Red
         End If
+        If Err.Number <> 5 And Err.Number <> 57 Then
+            DURUM.Text = "  PORT AÇILAMADI    hata no: " & Err.Number & _
+               "       " & ErrorToString()
+            DURUM.BackColor = Drawing.Color.Red
+        End If
 
     End Sub
 
     Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
 
-        ReceivedText(SerialPort1.ReadExisting())
+        Me.BeginInvoke(New Action(Of String)(AddressOf ReceivedText), SerialPort1.ReadExisting())
 
     End Sub
 
@@ -128,12 +134,19 @@ Eric:
 
     Private Sub sendbuton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sendbuton.Click
 
+        On Error GoTo Hatasi
         Timer2.Enabled = True
         SerialPort1.Write(Text2.Text)
 
 
         Text1.Text = (textaktar2)
         textaktar2 = ""
+        Exit Sub
+
+Hatasi:
+        DURUM.Text = "  port açık değil   hata no: " & Err.Number & _
+               "       " & ErrorToString()
+        DURUM.BackColor = Drawing.Color.Red
 
     End Sub
     Private Sub animasyon(ByVal say)

@@ -67,6 +67,9 @@ Public Class SerialTests
 
     <Fact>
     Public Sub SendDeliversTheTextAndShowsTheAnswer()
+        form.sendbuton.PerformClick()
+        Assert.StartsWith("  port açık değil   hata no: 5 ", form.DURUM.Text)
+
         Open()
         For Each sent In {"LCDWR 1,1-MERHABA", "LCDCB"}
             form.Text2.Text = sent
