@@ -60,7 +60,7 @@ Public Class Form1
     End Sub
 
     Private Sub openport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openport.Click
-        On Error GoTo Eric
+        On Error GoTo Hatasi
         SerialPort1.PortName = portisim.Text
         SerialPort1.BaudRate = Combo1.Text
 
@@ -78,7 +78,7 @@ Public Class Form1
         DURUM.Text = " PORT AÇILDI"
         DURUM.BackColor = Drawing.Color.GreenYellow
         Exit Sub
-Eric:
+Hatasi:
         If Err.Number = 5 Then
             DURUM.Text = "  Açık olan Port'u tekrar açtınız. PORT HALA AÇIK    hata no: " & Err.Number & _
               "     " & ErrorToString()
