@@ -392,7 +392,7 @@ Hatasi:
         ElseIf say = 51 Then
             cont = 0
 
-            SerialPort1.Write("LCDWR 1,1-" + Chr(Val("&H3")) + "  READ CH. EPROM ")
+            SerialPort1.Write("LCDWR 1,1-" + Chr(3) + "  READ CH. EPROM ")
 
         ElseIf say = 52 Then
             cont = 0
